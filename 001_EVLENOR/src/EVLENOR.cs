@@ -185,6 +185,91 @@ namespace EVLENOR {
                         [MarshalAs(UnmanagedType.Struct)] 
                         [In()] 
                         object CustomData);
+
+        [DispIdAttribute(247)]
+        string LCD_ROW1TEXT {
+            [DispIdAttribute(247)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [DispIdAttribute(247)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [param: In()]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispIdAttribute(248)]
+        string LCD_ROW2TEXT {
+            [DispIdAttribute(248)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [DispIdAttribute(248)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [param: In()]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispIdAttribute(249)]
+        string LCD_ROW3TEXT {
+            [DispIdAttribute(249)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [DispIdAttribute(249)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [param: In()]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispIdAttribute(250)]
+        string LCD_ROW4TEXT {
+            [DispIdAttribute(250)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [DispIdAttribute(250)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [param: In()]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispIdAttribute(251)]
+        int LCD_DeviceNo {
+            [DispIdAttribute(251)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            get;
+            [DispIdAttribute(251)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [param: In()]
+            set;
+        }
+
+        [DispIdAttribute(252)]
+        int LCD_Columns {
+            [DispIdAttribute(252)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            get;
+            [DispIdAttribute(252)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [param: In()]
+            set;
+        }
+
+        [DispIdAttribute(253)]
+        TxI2C_Speed I2C_Speed {
+            [DispIdAttribute(253)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            get;
+            [DispIdAttribute(253)]
+            [MethodImplAttribute(MethodImplOptions.InternalCall)]
+            [param: In()]
+            set;
+        }
     }
 
     /// <summary>

@@ -157,6 +157,25 @@ namespace EVLENOR
     [ComVisible(false)]
     public delegate void IUSBLCDXEvents_OnPaintEventHandler();
 
+    /// <summary>
+    /// The control's event interface as .NET sees it; Form1 handles no event of the control, so it
+    /// declares none.
+    /// </summary>
+    [ComVisible(false)]
+    public interface IUSBLCDXEvents_Event
+    {
+    }
+
+    /// <summary>
+    /// Coclass interface: the control's default interface with its events, created as USBLCDXClass.
+    /// </summary>
+    [ComImport]
+    [Guid("57AAC5D8-8C09-4AC9-8476-0E3202BA6166")]
+    [CoClass(typeof(USBLCDXClass))]
+    public interface USBLCDX : IUSBLCDX, IUSBLCDXEvents_Event
+    {
+    }
+
     [ComImport]
     [ClassInterface(ClassInterfaceType.None)]
     [ComSourceInterfaces("EVLENOR.IUSBLCDXEvents\0\0")]
@@ -183,6 +202,24 @@ namespace EVLENOR
             [param: MarshalAs(UnmanagedType.Interface)]
             set;
         }
+
+        /// <summary>
+        /// IUSBLCDX declares the font's accessors as methods, which the property's accessors cannot
+        /// implement, so they are implemented here explicitly with the same DispId.
+        /// </summary>
+        [DispId(-512)]
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        [return: MarshalAs(UnmanagedType.Interface)]
+        [return: ComAliasName("stdole.IFontDisp")]
+        extern stdole.IFontDisp IUSBLCDX.get_Font();
+
+        [DispId(-512)]
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        extern void IUSBLCDX.let_Font([In] [MarshalAs(UnmanagedType.Interface)] [ComAliasName("stdole.IFontDisp")] stdole.IFontDisp Value);
+
+        [DispId(-512)]
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        extern void IUSBLCDX.set_Font([In] [MarshalAs(UnmanagedType.Interface)] [ComAliasName("stdole.IFontDisp")] ref stdole.IFontDisp Value);
 
         /// <summary>
         /// All members below are implemented by the COM object; calls go through the runtime's
@@ -239,5 +276,97 @@ namespace EVLENOR
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(246)]
         public virtual extern void LCD_DefineCustomChar([In] int CharNo, [In] [MarshalAs(UnmanagedType.Struct)] object CustomData);
+
+        [DispId(247)]
+        public virtual extern string LCD_ROW1TEXT
+        {
+            [DispId(247)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [DispId(247)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispId(248)]
+        public virtual extern string LCD_ROW2TEXT
+        {
+            [DispId(248)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [DispId(248)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispId(249)]
+        public virtual extern string LCD_ROW3TEXT
+        {
+            [DispId(249)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [DispId(249)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispId(250)]
+        public virtual extern string LCD_ROW4TEXT
+        {
+            [DispId(250)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [DispId(250)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispId(251)]
+        public virtual extern int LCD_DeviceNo
+        {
+            [DispId(251)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            get;
+            [DispId(251)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            set;
+        }
+
+        [DispId(252)]
+        public virtual extern int LCD_Columns
+        {
+            [DispId(252)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            get;
+            [DispId(252)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            set;
+        }
+
+        [DispId(253)]
+        public virtual extern TxI2C_Speed I2C_Speed
+        {
+            [DispId(253)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            get;
+            [DispId(253)]
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: In]
+            set;
+        }
     }
 }
