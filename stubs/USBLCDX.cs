@@ -96,10 +96,7 @@ namespace USBLCDXStub
             byte[] bytes = ParseHex(WriteData);
             byte[] registers = Registers(bytes[0] >> 1);
             int pointer = bytes.Length > 1 ? bytes[1] : 0;
-            for (int i = 2; i < bytes.Length; i++)
-            {
-                registers[(pointer + i - 2) & 0xFF] = bytes[i];
-            }
+            WriteBytes(registers, pointer, bytes.Skip(2));
             ReadData = ReadHex(registers, pointer, ReadLen);
         }
 
@@ -110,11 +107,7 @@ namespace USBLCDXStub
 
         public void I2C_WriteEEPROM(TxI2C_Epromtype Eprom, int Addr, object Data)
         {
-            byte[] bytes = ParseHex(Data);
-            for (int i = 0; i < bytes.Length; i++)
-            {
-                Registers(EepromSlave)[(Addr + i) & 0xFF] = bytes[i];
-            }
+            WriteBytes(Registers(EepromSlave), Addr, ParseHex(Data));
         }
 
         public void HexToValue(object Hex, ref int Value)
@@ -144,6 +137,14 @@ namespace USBLCDXStub
         {
             return Convert.ToString(hex).Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries)
                 .Select(b => Convert.ToByte(b, 16)).ToArray();
+        }
+
+        private static void WriteBytes(byte[] registers, int from, IEnumerable<byte> bytes)
+        {
+            foreach (byte b in bytes)
+            {
+                registers[from++ & 0xFF] = b;
+            }
         }
 
         private static string ReadHex(byte[] registers, int from, int count)
