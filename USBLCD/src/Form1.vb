@@ -55,7 +55,7 @@ Public Class Form1
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         Dim Dat As Object = ""
-        AxUSBLCDX1.I2C_ReadEEPROM(1, 0, 7, Dat)
+        AxUSBLCDX1.I2C_ReadEEPROM(TxI2C_Epromtype.eprom24C02, 0, 7, Dat)
         Label2.Text = Dat
         AxUSBLCDX1.LCD_Print(Dat)
     End Sub
@@ -69,7 +69,7 @@ Public Class Form1
             Dat += Hex(Asc(Mid(DatHexTxt, i, 1))) + " "    'extract one char, convert it into hex val followed by space 
         Next
         AxUSBLCDX1.LCD_Print(Dat)
-        AxUSBLCDX1.I2C_WriteEEPROM(1, 0, Dat)
+        AxUSBLCDX1.I2C_WriteEEPROM(TxI2C_Epromtype.eprom24C02, 0, Dat)
     End Sub
 
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
