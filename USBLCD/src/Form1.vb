@@ -87,7 +87,7 @@ Public Class Form1
         LowByteHex = Mid(CathodeDat, 4, 2)
         AxUSBLCDX1.HexToValue(HighByteHex, HighByte)
         AxUSBLCDX1.HexToValue(LowByteHex, LowByte)
-        Value = CLng(HighByte * 256 + LowByte)    '12 bit number
+        Value = HighByte * 256 + LowByte    '12 bit number
 
         'Convert value to voltage
         Volt = Value * 5.01 / 4095  '5V @ 4095, adjust 5.01 to measured value
