@@ -10,7 +10,7 @@ namespace EVLENOR {
     /// </summary>
     [ComImportAttribute()]
     [GuidAttribute("57AAC5D8-8C09-4AC9-8476-0E3202BA6166")]
-    [TypeLibTypeAttribute(((short)(4160)))]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IUSBLCDX {
         
         /// <summary>

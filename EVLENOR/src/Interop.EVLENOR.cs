@@ -75,7 +75,7 @@ namespace EVLENOR
     [ComImport]
     [Guid("CCA105D4-0627-49C3-8181-D097ED4B5A30")]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface IUSBLCDXEvents
     {
         [PreserveSig]
