@@ -56,17 +56,17 @@ namespace USBLCDXStub
 
         public TxI2C_Speed I2C_Speed { get; set; }
 
-        public void LCD_Print(object Param1)
+        public void LCD_Print(object Value)
         {
-            SetRow(nextRow, Convert.ToString(Param1, CultureInfo.CurrentCulture));
+            SetRow(nextRow, Convert.ToString(Value, CultureInfo.CurrentCulture));
             nextRow = (nextRow + 1) % rows.Length;
         }
 
-        public void LCD_WriteToControlRegister(int Param1)
+        public void LCD_WriteToControlRegister(int Command)
         {
-            if ((Param1 & ~7) == 8)
+            if ((Command & ~7) == 8)
             {
-                DisplayOn = (Param1 & 4) != 0;
+                DisplayOn = (Command & 4) != 0;
                 ShowRows();
             }
         }
@@ -118,7 +118,7 @@ namespace USBLCDXStub
         stdole.IFontDisp IUSBLCDX.get_Font() { throw new NotSupportedException(); }
         void IUSBLCDX.let_Font(stdole.IFontDisp Value) { throw new NotSupportedException(); }
         void IUSBLCDX.set_Font(ref stdole.IFontDisp Value) { throw new NotSupportedException(); }
-        public void LCD_WriteToDataRegister(int Param1) { throw new NotSupportedException(); }
+        public void LCD_WriteToDataRegister(int Data) { throw new NotSupportedException(); }
         public void I2C_Read(int Slave, int Reg, ref object Data) { throw new NotSupportedException(); }
         public void I2C_ReadEEPROMbyte(TxI2C_Epromtype Eprom, int Addr, ref int Data) { throw new NotSupportedException(); }
 

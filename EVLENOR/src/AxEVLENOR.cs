@@ -97,12 +97,12 @@ namespace AxEVLENOR {
             }
         }
         
-        public virtual void LCD_Print(object param1) {
-            this.ocx.LCD_Print(param1);
+        public virtual void LCD_Print(object value) {
+            this.ocx.LCD_Print(value);
         }
         
-        public virtual void LCD_WriteToControlRegister(int param1) {
-            this.ocx.LCD_WriteToControlRegister(param1);
+        public virtual void LCD_WriteToControlRegister(int command) {
+            this.ocx.LCD_WriteToControlRegister(command);
         }
         
         public virtual void I2C_Stream(object writeData, int readLen, ref object readData) {

@@ -44,7 +44,7 @@ namespace EVLENOR {
                         ref stdole.IFontDisp Value);
 
         /// <summary>
-        /// Param1 is marshalled as a VARIANT, so the caller may pass any type the control accepts
+        /// Value is marshalled as a VARIANT, so the caller may pass any type the control accepts
         /// rather than only a string.
         /// </summary>
         [DispIdAttribute(235)]
@@ -52,19 +52,19 @@ namespace EVLENOR {
         void LCD_Print(
                         [MarshalAs(UnmanagedType.Struct)] 
                         [In()] 
-                        object Param1);
+                        object Value);
 
         [DispIdAttribute(234)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         void LCD_WriteToControlRegister(
                         [In()] 
-                        int Param1);
+                        int Command);
 
         [DispIdAttribute(236)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         void LCD_WriteToDataRegister(
                         [In()] 
-                        int Param1);
+                        int Data);
 
         /// <summary>
         /// ReadData is in/out by reference; the control replaces the passed VARIANT with what it

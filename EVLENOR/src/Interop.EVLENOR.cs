@@ -227,15 +227,15 @@ namespace EVLENOR
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(235)]
-        public virtual extern void LCD_Print([In] [MarshalAs(UnmanagedType.Struct)] object Param1);
+        public virtual extern void LCD_Print([In] [MarshalAs(UnmanagedType.Struct)] object Value);
 
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(234)]
-        public virtual extern void LCD_WriteToControlRegister([In] int Param1);
+        public virtual extern void LCD_WriteToControlRegister([In] int Command);
 
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(236)]
-        public virtual extern void LCD_WriteToDataRegister([In] int Param1);
+        public virtual extern void LCD_WriteToDataRegister([In] int Data);
 
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(237)]
