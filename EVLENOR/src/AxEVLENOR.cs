@@ -89,9 +89,9 @@ namespace AxEVLENOR {
         }
         
         public void EndInit() {
-            this.ocx = ((EVLENOR.IUSBLCDX)(Microsoft.VisualBasic.Interaction.CreateObject("EVLENOR.USBLCDX", "")));
+            this.ocx = (EVLENOR.IUSBLCDX)Microsoft.VisualBasic.Interaction.CreateObject("EVLENOR.USBLCDX", "");
             Control control = this.ocx as Control;
-            if ((control != null)) {
+            if (control != null) {
                 control.Dock = DockStyle.Fill;
                 this.Controls.Add(control);
             }
