@@ -119,18 +119,18 @@ Public Class Form1Tests
         Using form = Open(1)
             form.Button13.PerformClick()
             Assert.Equal("53 41 4D 50 4C 45 ", form.AxUSBLCDX1.LCD_ROW1TEXT)
-            Assert.Equal(New Byte() {&H53, &H41, &H4D, &H50, &H4C, &H45, 0}, Board(form).Registers(&H50).Take(7))
+            Assert.Equal(New Byte() {&H53, &H41, &H4D, &H50, &H4C, &H45, 0}, Board(form).Registers(USBLCDXStub.USBLCDX.EepromSlave).Take(7))
         End Using
     End Sub
 
     <Fact>
     Public Sub WriteEepromWithEmptyTextWritesNothing()
         Using form = Open(1)
-            Board(form).Registers(&H50)(0) = &H41
+            Board(form).Registers(USBLCDXStub.USBLCDX.EepromSlave)(0) = &H41
             form.TextBox1.Text = ""
             form.Button13.PerformClick()
             Assert.Equal("", form.AxUSBLCDX1.LCD_ROW1TEXT)
-            Assert.Equal(&H41, Board(form).Registers(&H50)(0))
+            Assert.Equal(&H41, Board(form).Registers(USBLCDXStub.USBLCDX.EepromSlave)(0))
         End Using
     End Sub
 
